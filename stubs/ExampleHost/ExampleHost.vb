@@ -34,9 +34,9 @@ Module ExampleHost
         Dim site As ObjectId = blocks.Add(New BlockTableRecord("Site") With {.IsFromExternalReference = True})
 
         modelSpace.AppendEntity(New Entity("AcDbLine", "LINE") With {
-            .Layer = "Walls", .Color = Color.FromColorIndex(1), .Linetype = "Continuous", .LineWeight = LineWeight.LineWeight050})
+            .Layer = "Walls", .Color = Color.FromColorIndex(1), .Linetype = "Continuous", .LineWeight = LineWeight.Weight050})
         modelSpace.AppendEntity(New Entity("AcDbCircle", "CIRCLE") With {
-            .Layer = "Hidden", .Color = Color.FromRgb(255, 128, 0), .Linetype = "Dashed", .LineWeight = LineWeight.LineWeight025})
+            .Layer = "Hidden", .Color = Color.FromRgb(255, 128, 0), .Linetype = "Dashed", .LineWeight = LineWeight.Weight025})
         modelSpace.AppendEntity(New BlockReference(door) With {.Layer = "Walls"})
         modelSpace.AppendEntity(New BlockReference(site))
         modelSpace.AppendEntity(New RasterImage("Photo"))

@@ -52,12 +52,6 @@ Namespace ZwSoft.ZwCAD.ApplicationServices
 
     Public Class DocumentCollectionEventArgs
         Inherits EventArgs
-
-        Public ReadOnly Document As Document
-
-        Public Sub New(doc As Document)
-            Document = doc
-        End Sub
     End Class
 
     Public Class DocumentDestroyedEventArgs
@@ -95,7 +89,7 @@ Namespace ZwSoft.ZwCAD.ApplicationServices
             End Get
             Set(value As Document)
                 m_Active = value
-                RaiseEvent DocumentBecameCurrent(Me, New DocumentCollectionEventArgs(value))
+                RaiseEvent DocumentBecameCurrent(Me, New DocumentCollectionEventArgs)
             End Set
         End Property
     End Class

@@ -11,36 +11,15 @@ Namespace ZwSoft.ZwCAD.DatabaseServices
     End Enum
 
     ''' <summary>
-    ''' Lineweights in hundredths of a millimetre, with the negative ByLayer, ByBlock and default.
+    ''' Lineweights in hundredths of a millimetre, with the negative ByLayer, ByBlock and default;
+    ''' any other number of hundredths is a lineweight too.
     ''' </summary>
     Public Enum LineWeight
-        ByLineWeightDefault = -3
+        ByDefault = -3
         ByBlock = -2
         ByLayer = -1
-        LineWeight000 = 0
-        LineWeight005 = 5
-        LineWeight009 = 9
-        LineWeight013 = 13
-        LineWeight015 = 15
-        LineWeight018 = 18
-        LineWeight020 = 20
-        LineWeight025 = 25
-        LineWeight030 = 30
-        LineWeight035 = 35
-        LineWeight040 = 40
-        LineWeight050 = 50
-        LineWeight053 = 53
-        LineWeight060 = 60
-        LineWeight070 = 70
-        LineWeight080 = 80
-        LineWeight090 = 90
-        LineWeight100 = 100
-        LineWeight106 = 106
-        LineWeight120 = 120
-        LineWeight140 = 140
-        LineWeight158 = 158
-        LineWeight200 = 200
-        LineWeight211 = 211
+        Weight025 = 25
+        Weight050 = 50
     End Enum
 
     ''' <summary>

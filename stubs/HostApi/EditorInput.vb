@@ -9,8 +9,8 @@ Imports ZwSoft.ZwCAD.DatabaseServices
 Namespace ZwSoft.ZwCAD.EditorInput
 
     Public Enum PromptStatus
-        [Error] = -5001
-        OK = 5100
+        OK
+        [Error]
     End Enum
 
     Public Class PromptSelectionResult
