@@ -180,7 +180,6 @@ Namespace ZwSoft.ZwCAD.DatabaseServices
         End Sub
 
         Public Function AddLayer(layer As LayerTableRecord) As ObjectId
-            layer.m_Database = Me
             Dim id As New ObjectId(layer)
             m_Layers.Add(layer.Name, id)
             Return id
