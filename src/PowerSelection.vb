@@ -145,10 +145,11 @@ Public Class PowerSelection
     Private Sub zcadDocument_BecameCurrent(ByVal sender As Object, ByVal e As DocumentCollectionEventArgs)
         Dim doc = Core.Application.DocumentManager.MdiActiveDocument
         If m_Palette.Visible Then
-            If m_AddEventFlag Then
-                AddHandler doc.ImpliedSelectionChanged, AddressOf ImpliedSelectionChanged
-                m_AddEventFlag = False
-            End If
+            ' Every drawing that becomes current is attached, not only the first; remove before
+            ' add keeps a drawing from being attached twice.
+            RemoveHandler doc.ImpliedSelectionChanged, AddressOf ImpliedSelectionChanged
+            AddHandler doc.ImpliedSelectionChanged, AddressOf ImpliedSelectionChanged
+            m_AddEventFlag = False
             m_MainBoard.Initialize(True)
         Else
             ' A palette hidden by closing the last drawing is shown again here for the new
