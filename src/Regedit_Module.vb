@@ -50,7 +50,8 @@ Module Regedit_Module
         ' RegCreateKey opens the path or creates it, so the first save works without an existing
         ' key.
         RegCreateKey(hKey, strPath, KeyHand)
-        RegSetValueEx(KeyHand, strValue, 0, REG_SZ, strdata, Len(strdata))
+        ' The size is in bytes of the ANSI text the call receives, with its terminating NUL.
+        RegSetValueEx(KeyHand, strValue, 0, REG_SZ, strdata, System.Text.Encoding.Default.GetByteCount(strdata) + 1)
         RegCloseKey(KeyHand)
     End Sub
 End Module
