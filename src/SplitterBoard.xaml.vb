@@ -909,8 +909,14 @@ Partial Public Class SplitterBoard
                     tempType(count) = "LARGE_RADIAL_DIMENSION"
 
                 Case FromZRX.LoadRes(246, "AcDbPointCloudEx")
+                    ReDim Preserve TempSurporttype(lib_count)
+                    TempSurporttype(lib_count) = tempType(count)
+                    lib_count += 1
                     tempType(count) = "ACDBPOINTCLOUDEX"
                 Case FromZRX.LoadRes(247, "SectionObject")
+                    ReDim Preserve TempSurporttype(lib_count)
+                    TempSurporttype(lib_count) = tempType(count)
+                    lib_count += 1
                     tempType(count) = "SECTIONOBJECT"
 
                 Case FromZRX.LoadRes(1001, "ALIGNMENTTAGENTITY")
@@ -1044,10 +1050,13 @@ Partial Public Class SplitterBoard
                             bIsNamedColor = True
                         End If
                 End Select
-                ' A named colour does not advance the count, so its reserved slot in
-                ' selectionColorECS_h is reused by the next index colour.
+                ' A named colour does not advance the count, and its reserved slot in
+                ' selectionColorECS_h is dropped again, so no empty slot reaches the filter. Slot 0
+                ' stays, left Nothing while no index colour is picked.
                 If Not bIsNamedColor Then
                     selectionColorECS_h_len += 1
+                ElseIf selectionColorECS_h_len > 0 Then
+                    ReDim Preserve selectionColorECS_h(selectionColorECS_h_len - 1)
                 End If
             End If
         Next
