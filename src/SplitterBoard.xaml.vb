@@ -72,14 +72,14 @@ Partial Public Class SplitterBoard
         ' matched as text, so the colour labels must use the same resource ids as the scan.
         m_arrSpecialName.Add("ByLayer")
         m_arrSpecialName.Add("ByBlock")
-        m_arrSpecialName.Add(FromZRX.LoadRes(228, "Default"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(221, "Red"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(222, "Yellow"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(223, "Green"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(224, "Cyan"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(225, "Blue"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(226, "Magenta"))
-        m_arrSpecialName.Add(FromZRX.LoadRes(220, "White"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Default, "Default"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Red, "Red"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Yellow, "Yellow"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Green, "Green"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Cyan, "Cyan"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Blue, "Blue"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Magenta, "Magenta"))
+        m_arrSpecialName.Add(FromZRX.LoadRes(AppRes.IDS_SMS_White, "White"))
 
         ' Category index shared by arrObjList, arrTable, Append2List and the backup: 0 type, 1
         ' layer, 2 linetype, 3 block, 4 image, 5 xref, 6 colour, 7 lineweight. The ListBox
@@ -279,10 +279,10 @@ Partial Public Class SplitterBoard
                     Dim psrSmm As PromptSelectionResult = ed.SelectImplied()
                     If psrSmm.Status = PromptStatus.OK Then
                         Dim acSSet As SelectionSet = psrSmm.Value
-                        TextBlock1.Text = FromZRX.LoadRes(155, "Object selected: ") + " " + acSSet.Count.ToString + " " + FromZRX.LoadRes(156, " found")
+                        TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Object_selected, "Object selected: ") + " " + acSSet.Count.ToString + " " + FromZRX.LoadRes(AppRes.IDS_SMS_found, " found")
                         acSSet.Dispose()
                     Else
-                        TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+                        TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
                         ' Without a pickfirst selection, highlights left from before are cleared
                         ' so the lists match the drawing.
                         clearAllSelectedInListBox()
@@ -400,7 +400,7 @@ Partial Public Class SplitterBoard
         End If
 
         '扫描所有对象，获取信息
-        TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+        TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
 
         '首先检索出当前所有可选中物体
         Dim obj As ObjectId
@@ -463,18 +463,18 @@ Partial Public Class SplitterBoard
                                     ' value leaves the raw class name.
                                     Dim IsAssociative As Integer = br.IsAssocArrayBlockRef
                                     If blkref.IsFromExternalReference Then
-                                        type = FromZRX.LoadRes(177, "External Reference")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_External_Reference, "External Reference")
                                     ElseIf IsAssociative = 0 Then
-                                        type = FromZRX.LoadRes(178, "Block Reference")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference")
                                     ElseIf IsAssociative = 1 Then
-                                        type = FromZRX.LoadRes(243, "Array Rect")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Rect, "Array Rect")
                                     ElseIf IsAssociative = 2 Then
-                                        type = FromZRX.LoadRes(245, "Array Polar")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Polar, "Array Polar")
                                     ElseIf IsAssociative = 3 Then
-                                        type = FromZRX.LoadRes(244, "Array Path")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Path, "Array Path")
                                     End If
                                 ElseIf type = "AcDbMInsertBlock" Then
-                                    type = FromZRX.LoadRes(179, "MInsert Block")
+                                    type = FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block")
                                 Else
                                     type = objtype_change(type)
                                 End If
@@ -505,21 +505,21 @@ Partial Public Class SplitterBoard
                                     SColor = CStr(acEnt.ColorIndex)
                                     Select Case SColor
                                         Case "1"
-                                            SColor = FromZRX.LoadRes(221, "Red")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Red, "Red")
                                         Case "2"
-                                            SColor = FromZRX.LoadRes(222, "Yellow")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Yellow, "Yellow")
                                         Case "3"
-                                            SColor = FromZRX.LoadRes(223, "Green")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Green, "Green")
                                         Case "4"
-                                            SColor = FromZRX.LoadRes(224, "Cyan")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Cyan, "Cyan")
                                         Case "5"
-                                            SColor = FromZRX.LoadRes(225, "Blue")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Blue, "Blue")
                                         Case "6"
-                                            SColor = FromZRX.LoadRes(226, "Magenta")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Magenta, "Magenta")
                                         Case "7"
-                                            SColor = FromZRX.LoadRes(220, "White")
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_White, "White")
                                         Case Else
-                                            SColor = FromZRX.LoadRes(147, "Color") + SColor
+                                            SColor = FromZRX.LoadRes(AppRes.IDS_SMS_Color, "Color") + SColor
                                     End Select
                                 ElseIf acEnt.Color.ColorMethod = ColorMethod.ByBlock Then
                                     SColor = "ByBlock"
@@ -552,7 +552,7 @@ Partial Public Class SplitterBoard
                                 add2HashTable(LineWeightHashTable, LW, linewidthod)
 
                                 If type <> "" Then
-                                    If type = FromZRX.LoadRes(179, "MInsert Block") Or type = FromZRX.LoadRes(178, "Block Reference") Then
+                                    If type = FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block") Or type = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference") Then
                                         '添加图块名
                                         Dim blknameod As New ObjectDatas
                                         Dim blockRef As BlockReference = CType(acEnt, BlockReference)
@@ -568,19 +568,19 @@ Partial Public Class SplitterBoard
                                         Dim curbtr As BlockTableRecord = CType(acTrans.GetObject(blkDefId, OpenMode.ForRead, True), BlockTableRecord)
                                         blknameod.BlockNameValue = curbtr.Name
                                         add2HashTable(BlkNameHashTable, curbtr.Name, blknameod)
-                                    ElseIf type = FromZRX.LoadRes(197, "Raster Image") Then
+                                    ElseIf type = FromZRX.LoadRes(AppRes.IDS_SMS_Raster_Image, "Raster Image") Then
                                         '添加图片名
                                         Dim ImgNameod As New ObjectDatas
                                         ImgNameod.ImageNameValue = CType(acEnt, RasterImage).Name
                                         add2HashTable(ImgNameHashTable, CType(acEnt, RasterImage).Name, ImgNameod)
-                                    ElseIf type = FromZRX.LoadRes(177, "External Reference") Then
+                                    ElseIf type = FromZRX.LoadRes(AppRes.IDS_SMS_External_Reference, "External Reference") Then
                                         '添加XREF（与图块类似）
                                         Dim XrefNameod As New ObjectDatas
                                         XrefNameod.XrefNameValue = CType(acEnt, BlockReference).Name
                                         add2HashTable(XrefNameHashTable, CType(acEnt, BlockReference).Name, XrefNameod)
-                                    ElseIf type = FromZRX.LoadRes(243, "Array Rect") Or _
-                                           type = FromZRX.LoadRes(245, "Array Polar") Or _
-                                           type = FromZRX.LoadRes(244, "Array Path") Then
+                                    ElseIf type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Rect, "Array Rect") Or _
+                                           type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Polar, "Array Polar") Or _
+                                           type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Path, "Array Path") Then
                                         Dim blknameod As New ObjectDatas
                                         ' Arrays are listed by the reference's own name, which can
                                         ' be anonymous and start with "*"; Select_Items escapes
@@ -731,82 +731,82 @@ Partial Public Class SplitterBoard
             ' label must come from the same resource id as in the scan, or it stays as the label
             ' text.
             Select Case tempType(count)
-                Case FromZRX.LoadRes(200, "Viewport")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Viewport, "Viewport")
                     tempType(count) = "VIEWPORT"
-                Case FromZRX.LoadRes(201, "Arc")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Arc, "Arc")
                     tempType(count) = "ARC"
-                Case FromZRX.LoadRes(202, "Circle")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Circle, "Circle")
                     tempType(count) = "CIRCLE"
-                Case FromZRX.LoadRes(203, "Ellipse")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Ellipse, "Ellipse")
                     tempType(count) = "ELLIPSE"
-                Case FromZRX.LoadRes(204, "Hatch")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Hatch, "Hatch")
                     tempType(count) = "HATCH"
-                Case FromZRX.LoadRes(205, "Leader")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Leader, "Leader")
                     tempType(count) = "LEADER"
-                Case FromZRX.LoadRes(207, "Line")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Line, "Line")
                     tempType(count) = "LINE"
-                Case FromZRX.LoadRes(208, "Mline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Mline, "Mline")
                     tempType(count) = "MLINE"
-                Case FromZRX.LoadRes(209, "MText")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_MText, "MText")
                     tempType(count) = "MTEXT"
-                Case FromZRX.LoadRes(210, "Point")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Point, "Point")
                     tempType(count) = "POINT"
-                Case FromZRX.LoadRes(211, "Ray")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Ray, "Ray")
                     tempType(count) = "RAY"
-                Case FromZRX.LoadRes(212, "Region")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Region, "Region")
                     tempType(count) = "REGION"
-                Case FromZRX.LoadRes(213, "Shape")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Shape, "Shape")
                     tempType(count) = "SHAPE"
-                Case FromZRX.LoadRes(214, "Spline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Spline, "Spline")
                     tempType(count) = "SPLINE"
-                Case FromZRX.LoadRes(216, "Text")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Text, "Text")
                     tempType(count) = "TEXT"
-                Case FromZRX.LoadRes(218, "Xline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Xline, "Xline")
                     tempType(count) = "XLINE"
                     '第1工具集添加的实体类名
-                Case FromZRX.LoadRes(219, "Wipeout")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Wipeout, "Wipeout")
                     tempType(count) = "WIPEOUT"
-                Case FromZRX.LoadRes(193, "Multileader")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Multileader, "Multileader")
                     tempType(count) = "MULTILEADER"
-                Case FromZRX.LoadRes(199, "Tolerance ")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Tolerance, "Tolerance ")
                     tempType(count) = "TOLERANCE"
-                Case FromZRX.LoadRes(198, "Solid ")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Solid, "Solid ")
                     tempType(count) = "SOLID"
                     '第3工具集添加的实体类名
-                Case FromZRX.LoadRes(182, "3D Solid")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_3D_Solid, "3D Solid")
                     tempType(count) = "3DSOLID"
-                Case FromZRX.LoadRes(180, "3D Face")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_3D_Face, "3D Face")
                     tempType(count) = "3DFACE"
-                Case FromZRX.LoadRes(183, "Attribute")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Attribute, "Attribute")
                     tempType(count) = "ATTDEF"
                     '其他
-                Case FromZRX.LoadRes(206, "Polyline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Polyline, "Polyline")
                     tempType(count) = "LWPOLYLINE"
                     '第5工具集添加的实体类名
-                Case FromZRX.LoadRes(197, "Raster Image")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Raster_Image, "Raster Image")
                     tempType(count) = "IMAGE"
-                Case FromZRX.LoadRes(229, "GEOMAP Image")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_GeoMap_Image, "GEOMAP Image")
                     tempType(count) = "GEOMAPIMAGE"
-                Case FromZRX.LoadRes(248, "Drawing View")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_ViewBorder, "Drawing View")
                     tempType(count) = "DRAWINGVIEW"
-                Case FromZRX.LoadRes(249, "Detail Boundary")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_DetailSymbol, "Detail Boundary")
                     tempType(count) = "DETAILBOUNDARY"
-                Case FromZRX.LoadRes(250, "Section Line")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_SectionSymbol, "Section Line")
                     tempType(count) = "SECTIONLINE"
-                Case FromZRX.LoadRes(215, "Table")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Table, "Table")
                     tempType(count) = "ACAD_TABLE"
-                Case FromZRX.LoadRes(232, "OLE")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_OLE, "OLE")
                     tempType(count) = "OLE2FRAME"
-                Case FromZRX.LoadRes(233, "Body")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Body, "Body")
                     tempType(count) = "BODY"
-                Case FromZRX.LoadRes(234, "ArcAlignedText")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_ArcAlignedText, "ArcAlignedText")
                     tempType(count) = "ARCALIGNEDTEXT"
-                Case FromZRX.LoadRes(235, "SmartVoice")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_SmartVoice, "SmartVoice")
                     tempType(count) = "SMARTVOICE"
 
                     '第X工具集（即阵列了）
                     '记录支持阵列的类型
-                Case FromZRX.LoadRes(243, "Array Rect")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Rect, "Array Rect")
                     ' Several labels share one DXF type (INSERT, POLYLINE, DIMENSION), so the
                     ' filter alone cannot tell them apart. The label is kept in TempSurporttype
                     ' and checked against each found entity later. For example, picking only
@@ -816,160 +816,160 @@ Partial Public Class SplitterBoard
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
-                Case FromZRX.LoadRes(245, "Array Polar")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Polar, "Array Polar")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
 
-                Case FromZRX.LoadRes(244, "Array Path")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Path, "Array Path")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
-                Case FromZRX.LoadRes(178, "Block Reference")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
-                Case FromZRX.LoadRes(177, "External Reference")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_External_Reference, "External Reference")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
-                Case FromZRX.LoadRes(179, "MInsert Block")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "INSERT"
-                Case FromZRX.LoadRes(194, "Polyface Mesh")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Polyface_Mesh, "Polyface Mesh")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "POLYLINE"
-                Case FromZRX.LoadRes(195, "2D Polyline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_2D_Polyline, "2D Polyline")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "POLYLINE"
-                Case FromZRX.LoadRes(181, "3D Polyline")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_3D_Polyline, "3D Polyline")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "POLYLINE"
-                Case FromZRX.LoadRes(196, "Polygon Mesh")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Polygon_Mesh, "Polygon Mesh")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "POLYLINE"
-                Case FromZRX.LoadRes(192, "Rotated Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Rotated_Dimension, "Rotated Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(185, "Aligned Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Aligned_Dimension, "Aligned Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(186, "Angular Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Angular_Dimension, "Angular Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(188, "Diametric Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Diametric_Dimension, "Diametric Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(190, "Radial Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Radial_Dimension, "Radial Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(184, "3 Point Angular Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_3_Point_Angular_Dimension, "3 Point Angular Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(189, "Ordinate Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Ordinate_Dimension, "Ordinate Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "DIMENSION"
-                Case FromZRX.LoadRes(187, "Arc Length Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Arc_Length_Dimension, "Arc Length Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "ARC_DIMENSION"
-                Case FromZRX.LoadRes(191, "Jogged Dimension")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Jogged_Dimension, "Jogged Dimension")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "LARGE_RADIAL_DIMENSION"
 
-                Case FromZRX.LoadRes(246, "AcDbPointCloudEx")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_PointCloudEx, "AcDbPointCloudEx")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "ACDBPOINTCLOUDEX"
-                Case FromZRX.LoadRes(247, "SectionObject")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Section, "SectionObject")
                     ReDim Preserve TempSurporttype(lib_count)
                     TempSurporttype(lib_count) = tempType(count)
                     lib_count += 1
                     tempType(count) = "SECTIONOBJECT"
 
-                Case FromZRX.LoadRes(1001, "ALIGNMENTTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKALIGNMENTTAGENTITY, "ALIGNMENTTAGENTITY")
                     tempType(count) = "ALIGNMENTTAGENTITY"
-                Case FromZRX.LoadRes(1002, "BASEPOINTTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKBASEPOINTTAGENTITY, "BASEPOINTTAGENTITY")
                     tempType(count) = "BASEPOINTTAGENTITY"
-                Case FromZRX.LoadRes(1003, "FLIPTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKFLIPTAGENTITY, "FLIPTAGENTITY")
                     tempType(count) = "FLIPTAGENTITY"
-                Case FromZRX.LoadRes(1004, "LINEARTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKLINEARTAGENTITY, "LINEARTAGENTITY")
                     tempType(count) = "LINEARTAGENTITY"
-                Case FromZRX.LoadRes(1005, "LOOKUPTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKLOOKUPTAGENTITY, "LOOKUPTAGENTITY")
                     tempType(count) = "LOOKUPTAGENTITY"
-                Case FromZRX.LoadRes(1006, "POINTTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKPOINTTAGENTITY, "POINTTAGENTITY")
                     tempType(count) = "POINTTAGENTITY"
-                Case FromZRX.LoadRes(1007, "POLARTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKPOLARTAGENTITY, "POLARTAGENTITY")
                     tempType(count) = "POLARTAGENTITY"
-                Case FromZRX.LoadRes(1008, "ROTATIONTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKROTATIONTAGENTITY, "ROTATIONTAGENTITY")
                     tempType(count) = "ROTATIONTAGENTITY"
-                Case FromZRX.LoadRes(1009, "VISIBILITYTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKVISIBILITYTAGENTITY, "VISIBILITYTAGENTITY")
                     tempType(count) = "VISIBILITYTAGENTITY"
-                Case FromZRX.LoadRes(1010, "XYTAGENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_BLOCKXYTAGENTITY, "XYTAGENTITY")
                     tempType(count) = "XYTAGENTITY"
-                Case FromZRX.LoadRes(1011, "TAGALIGNMENTGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGALIGNMENTGRIPENTITY, "TAGALIGNMENTGRIPENTITY")
                     tempType(count) = "TAGALIGNMENTGRIPENTITY"
-                Case FromZRX.LoadRes(1012, "TAGFLIPGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGFLIPGRIPENTITY, "TAGFLIPGRIPENTITY")
                     tempType(count) = "TAGFLIPGRIPENTITY"
-                Case FromZRX.LoadRes(1013, "TAGLINEARGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGLINEARGRIPENTITY, "TAGLINEARGRIPENTITY")
                     tempType(count) = "TAGLINEARGRIPENTITY"
-                Case FromZRX.LoadRes(1014, "TAGLOOKUPGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGLOOKUPGRIPENTITY, "TAGLOOKUPGRIPENTITY")
                     tempType(count) = "TAGLOOKUPGRIPENTITY"
-                Case FromZRX.LoadRes(1015, "TAGPOLARGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGPOLARGRIPENTITY, "TAGPOLARGRIPENTITY")
                     tempType(count) = "TAGPOLARGRIPENTITY"
-                Case FromZRX.LoadRes(1016, "TAGROTATIONGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGROTATIONGRIPENTITY, "TAGROTATIONGRIPENTITY")
                     tempType(count) = "TAGROTATIONGRIPENTITY"
-                Case FromZRX.LoadRes(1017, "TAGVISIBILITYGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGVISIBILITYGRIPENTITY, "TAGVISIBILITYGRIPENTITY")
                     tempType(count) = "TAGVISIBILITYGRIPENTITY"
-                Case FromZRX.LoadRes(1018, "TAGXYGRIPENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGXYGRIPENTITY, "TAGXYGRIPENTITY")
                     tempType(count) = "TAGXYGRIPENTITY"
-                Case FromZRX.LoadRes(1019, "TAGARRAYACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGARRAYACTIONENTITY, "TAGARRAYACTIONENTITY")
                     tempType(count) = "TAGARRAYACTIONENTITY"
-                Case FromZRX.LoadRes(1020, "TAGFLIPACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGFLIPACTIONENTITY, "TAGFLIPACTIONENTITY")
                     tempType(count) = "TAGFLIPACTIONENTITY"
-                Case FromZRX.LoadRes(1021, "TAGLOOKUPACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGLOOKUPACTIONENTITY, "TAGLOOKUPACTIONENTITY")
                     tempType(count) = "TAGLOOKUPACTIONENTITY"
-                Case FromZRX.LoadRes(1022, "TAGMOVEACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGMOVEACTIONENTITY, "TAGMOVEACTIONENTITY")
                     tempType(count) = "TAGMOVEACTIONENTITY"
-                Case FromZRX.LoadRes(1023, "TAGPOLARSTRETCHACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGPOLARSTRETCHACTIONENTITY, "TAGPOLARSTRETCHACTIONENTITY")
                     tempType(count) = "TAGPOLARSTRETCHACTIONENTITY"
-                Case FromZRX.LoadRes(1024, "TAGROTATEACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGROTATIONACTIONENTITY, "TAGROTATEACTIONENTITY")
                     tempType(count) = "TAGROTATEACTIONENTITY"
-                Case FromZRX.LoadRes(1025, "TAGSCALEACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGSCALEACTIONENTITY, "TAGSCALEACTIONENTITY")
                     tempType(count) = "TAGSCALEACTIONENTITY"
-                Case FromZRX.LoadRes(1026, "TAGSTRETCHACTIONENTITY")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_TAGSTRETCHACTIONENTITY, "TAGSTRETCHACTIONENTITY")
                     tempType(count) = "TAGSTRETCHACTIONENTITY"
 
             End Select
@@ -1015,29 +1015,29 @@ Partial Public Class SplitterBoard
                 ReDim Preserve selectionColorECS_h(selectionColorECS_h_len)
                 bIsNamedColor = False
                 Select Case RGB_ECS
-                    Case FromZRX.LoadRes(221, "Red")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Red, "Red")
                         selectionColorECS_h(selectionColorECS_h_len) = 1
-                    Case FromZRX.LoadRes(222, "Yellow")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Yellow, "Yellow")
                         selectionColorECS_h(selectionColorECS_h_len) = 2
-                    Case FromZRX.LoadRes(223, "Green")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Green, "Green")
                         selectionColorECS_h(selectionColorECS_h_len) = 3
-                    Case FromZRX.LoadRes(224, "Cyan")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Cyan, "Cyan")
                         selectionColorECS_h(selectionColorECS_h_len) = 4
-                    Case FromZRX.LoadRes(225, "Blue")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Blue, "Blue")
                         selectionColorECS_h(selectionColorECS_h_len) = 5
-                    Case FromZRX.LoadRes(226, "Magenta")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_Magenta, "Magenta")
                         selectionColorECS_h(selectionColorECS_h_len) = 6
-                    Case FromZRX.LoadRes(220, "White")
+                    Case FromZRX.LoadRes(AppRes.IDS_SMS_White, "White")
                         selectionColorECS_h(selectionColorECS_h_len) = 7
                     Case "ByBlock"
                         selectionColorECS_h(selectionColorECS_h_len) = 0
                     Case "ByLayer"
                         selectionColorECS_h(selectionColorECS_h_len) = 256
                     Case Else
-                        Dim strSubPrefix As String = FromZRX.LoadRes(147, "Color")
+                        Dim strSubPrefix As String = FromZRX.LoadRes(AppRes.IDS_SMS_Color, "Color")
                         ' Index colours without a name were listed as the "Color" label plus the
                         ' number, e.g. "Color42". The text after the prefix is the index. The
-                        ' prefix must come from the same resource id 147 that the scan used.
+                        ' prefix must come from IDS_SMS_Color, as in the scan.
                         If Mid(RGB_ECS, 1, strSubPrefix.Length) = strSubPrefix Then
                             '0~255的index颜色
                             selectionColorECS_h(selectionColorECS_h_len) = Mid(RGB_ECS, strSubPrefix.Length + 1)
@@ -1151,7 +1151,7 @@ Partial Public Class SplitterBoard
                     templineWeightof(LineWeightCount) = "-1"
                 Case "ByBlock"
                     templineWeightof(LineWeightCount) = "-2"
-                Case FromZRX.LoadRes(228, "Default")
+                Case FromZRX.LoadRes(AppRes.IDS_SMS_Default, "Default")
                     templineWeightof(LineWeightCount) = "-3"
                 Case Else
                     ' Lineweights were listed as hundredths of a millimetre with two decimals and
@@ -1347,7 +1347,7 @@ Partial Public Class SplitterBoard
             ' No category has a pick, so the drawing selection is cleared instead of building a
             ' filter.
             If selectionLib_type Is Nothing Then
-                TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+                TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
                 Dim TempIds As ObjectId() = Nothing
 
                 Using acDoclock As DocumentLock = Application.DocumentManager.MdiActiveDocument.LockDocument()
@@ -1437,15 +1437,15 @@ Partial Public Class SplitterBoard
                                                     Dim typeBtr As BlockTableRecord = CType(acTrans.GetObject(typeRef.BlockTableRecord, OpenMode.ForRead), BlockTableRecord)
                                                     Dim IsAssociative As Integer = typeRef.IsAssocArrayBlockRef
                                                     If typeBtr.IsFromExternalReference Then
-                                                        Name = FromZRX.LoadRes(177, "External Reference")
+                                                        Name = FromZRX.LoadRes(AppRes.IDS_SMS_External_Reference, "External Reference")
                                                     ElseIf IsAssociative = 0 Then
-                                                        Name = FromZRX.LoadRes(178, "Block Reference")
+                                                        Name = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference")
                                                     ElseIf IsAssociative = 1 Then
-                                                        Name = FromZRX.LoadRes(243, "Array Rect")
+                                                        Name = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Rect, "Array Rect")
                                                     ElseIf IsAssociative = 2 Then
-                                                        Name = FromZRX.LoadRes(245, "Array Polar")
+                                                        Name = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Polar, "Array Polar")
                                                     ElseIf IsAssociative = 3 Then
-                                                        Name = FromZRX.LoadRes(244, "Array Path")
+                                                        Name = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Path, "Array Path")
                                                     End If
                                                     For idx = 0 To UBound(TempSurporttype)
                                                         If TempSurporttype(idx) = Name Then
@@ -1454,7 +1454,7 @@ Partial Public Class SplitterBoard
                                                         End If
                                                     Next
                                                 Case "AcDbMInsertBlock"
-                                                    Name = FromZRX.LoadRes(179, "MInsert Block")
+                                                    Name = FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block")
                                                     For idx = 0 To UBound(TempSurporttype)
                                                         If TempSurporttype(idx) = Name Then
                                                             bKeep = True
@@ -1464,21 +1464,21 @@ Partial Public Class SplitterBoard
                                                 ' Compares objtype_change output with these labels,
                                                 ' so for these variants it must give the same text
                                                 ' the type list shows.
-                                                Case FromZRX.LoadRes(194, "Polyface Mesh"), _
-                                                     FromZRX.LoadRes(195, "2D Polyline"), _
-                                                     FromZRX.LoadRes(181, "3D Polyline"), _
-                                                     FromZRX.LoadRes(196, "Polygon Mesh"), _
-                                                     FromZRX.LoadRes(192, "Rotated Dimension"), _
-                                                     FromZRX.LoadRes(185, "Aligned Dimension"), _
-                                                     FromZRX.LoadRes(186, "Angular Dimension"), _
-                                                     FromZRX.LoadRes(188, "Diametric Dimension"), _
-                                                     FromZRX.LoadRes(190, "Radial Dimension"), _
-                                                     FromZRX.LoadRes(184, "3 Point Angular Dimension"), _
-                                                     FromZRX.LoadRes(189, "Ordinate Dimension"), _
-                                                     FromZRX.LoadRes(187, "Arc Length Dimension"), _
-                                                     FromZRX.LoadRes(191, "Jogged Dimension"), _
-                                                     FromZRX.LoadRes(246, "AcDbPointCloudEx"), _
-                                                     FromZRX.LoadRes(247, "SectionObject")
+                                                Case FromZRX.LoadRes(AppRes.IDS_SMS_Polyface_Mesh, "Polyface Mesh"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_2D_Polyline, "2D Polyline"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_3D_Polyline, "3D Polyline"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Polygon_Mesh, "Polygon Mesh"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Rotated_Dimension, "Rotated Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Aligned_Dimension, "Aligned Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Angular_Dimension, "Angular Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Diametric_Dimension, "Diametric Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Radial_Dimension, "Radial Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_3_Point_Angular_Dimension, "3 Point Angular Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Ordinate_Dimension, "Ordinate Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Arc_Length_Dimension, "Arc Length Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Jogged_Dimension, "Jogged Dimension"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_PointCloudEx, "AcDbPointCloudEx"), _
+                                                     FromZRX.LoadRes(AppRes.IDS_SMS_Section, "SectionObject")
                                                     For idx = 0 To UBound(TempSurporttype)
                                                         If TempSurporttype(idx) = Name Then
                                                             bKeep = True
@@ -1493,7 +1493,7 @@ Partial Public Class SplitterBoard
                                         End If
 
                                         '图片
-                                        If tempImgNameof(0) <> "" And Name = FromZRX.LoadRes(197, "Raster Image") Then
+                                        If tempImgNameof(0) <> "" And Name = FromZRX.LoadRes(AppRes.IDS_SMS_Raster_Image, "Raster Image") Then
                                             ' With image names picked, a raster image is kept only
                                             ' if its name is one of them, whatever the type check
                                             ' decided.
@@ -1507,7 +1507,7 @@ Partial Public Class SplitterBoard
                                         End If
 
                                         '图块
-                                        If tempBlkNameof(0) <> "" And (Name = FromZRX.LoadRes(179, "MInsert Block") Or Name = FromZRX.LoadRes(178, "Block Reference") Or _
+                                        If tempBlkNameof(0) <> "" And (Name = FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block") Or Name = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference") Or _
                                                 (TempSurporttype(0) = "" And (Name = "AcDbBlockReference" Or Name = "AcDbMInsertBlock"))) Then
                                             ' Compares block names with the definition name,
                                             ' resolved through DynamicBlockTableRecord for dynamic
@@ -1608,10 +1608,10 @@ Partial Public Class SplitterBoard
                 ed.UpdateScreen()
 
                 If (oSSet IsNot Nothing) Then
-                    TextBlock1.Text = FromZRX.LoadRes(155, "Object selected:") + " " + CStr(oSSet.Count) + " " + FromZRX.LoadRes(156, "found")
+                    TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Object_selected, "Object selected:") + " " + CStr(oSSet.Count) + " " + FromZRX.LoadRes(AppRes.IDS_SMS_found, "found")
                     oSSet.Dispose()
                 Else
-                    TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+                    TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
                 End If
             End Using
         End If
@@ -1632,17 +1632,17 @@ Partial Public Class SplitterBoard
                 temp_lineweight = "ByBlock"
                 LineWeightImage = "0.5"
             Case "-3"
-                temp_lineweight = FromZRX.LoadRes(228, "Default")
+                temp_lineweight = FromZRX.LoadRes(AppRes.IDS_SMS_Default, "Default")
                 LineWeightImage = "0.5"
             Case "0"
-                temp_lineweight = (CDbl(temp_lineweight) * 0.01).ToString("F2") & FromZRX.LoadRes(227, "mm")
+                temp_lineweight = (CDbl(temp_lineweight) * 0.01).ToString("F2") & FromZRX.LoadRes(AppRes.IDS_SMS_mm, "mm")
                 LineWeightImage = "0.5"
             Case Else
                 ' The swatch Rectangle's Height is bound to this string, so the invariant culture
                 ' keeps a "." decimal point. 25 gives a height of 1.5 and 211 gives 12.66. Zero
                 ' and the special values use a fixed 0.5 so their sample stays visible.
                 LineWeightImage = (CDbl(temp_lineweight) * 0.06).ToString(CultureInfo.InvariantCulture)
-                temp_lineweight = (CDbl(temp_lineweight) * 0.01).ToString("F2") & FromZRX.LoadRes(227, "mm")
+                temp_lineweight = (CDbl(temp_lineweight) * 0.01).ToString("F2") & FromZRX.LoadRes(AppRes.IDS_SMS_mm, "mm")
         End Select
 
         Return temp_lineweight
@@ -1683,7 +1683,7 @@ Partial Public Class SplitterBoard
                     Dim acSSet As SelectionSet = psrSmm.Value
 
 
-                    TextBlock1.Text = FromZRX.LoadRes(155, "Object selected: ") + " " + acSSet.Count.ToString + " " + FromZRX.LoadRes(156, " found")
+                    TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Object_selected, "Object selected: ") + " " + acSSet.Count.ToString + " " + FromZRX.LoadRes(AppRes.IDS_SMS_found, " found")
 
                     ' After the select-all command, every list entry is selected instead of
                     ' walking the objects.
@@ -1713,7 +1713,7 @@ Partial Public Class SplitterBoard
                                     Dim IsAssociative As Integer = br.IsAssocArrayBlockRef
                                     If blkref.IsFromExternalReference Then
                                         XrefName = br.Name
-                                        type = FromZRX.LoadRes(177, "External Reference")
+                                        type = FromZRX.LoadRes(AppRes.IDS_SMS_External_Reference, "External Reference")
                                     Else
                                         If (br.IsDynamicBlock) Then
                                             Dim acTblRec As BlockTableRecord = CType(acTrans.GetObject(br.DynamicBlockTableRecord, OpenMode.ForRead), BlockTableRecord)
@@ -1722,15 +1722,15 @@ Partial Public Class SplitterBoard
                                             LongTransName = br.Name
                                         End If
                                         If type = "AcDbMInsertBlock" Then
-                                            type = FromZRX.LoadRes(179, "MInsert Block")
+                                            type = FromZRX.LoadRes(AppRes.IDS_SMS_MInsert_Block, "MInsert Block")
                                         ElseIf IsAssociative = 0 Then
-                                            type = FromZRX.LoadRes(178, "Block Reference")
+                                            type = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Reference, "Block Reference")
                                         ElseIf IsAssociative = 1 Then
-                                            type = FromZRX.LoadRes(243, "Array Rect")
+                                            type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Rect, "Array Rect")
                                         ElseIf IsAssociative = 2 Then
-                                            type = FromZRX.LoadRes(245, "Array Polar")
+                                            type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Polar, "Array Polar")
                                         ElseIf IsAssociative = 3 Then
-                                            type = FromZRX.LoadRes(244, "Array Path")
+                                            type = FromZRX.LoadRes(AppRes.IDS_SMS_Associ_Path, "Array Path")
                                         End If
                                     End If
                                 End If
@@ -1765,21 +1765,21 @@ Partial Public Class SplitterBoard
                                         Color = CStr(ent.Color.ColorIndex)
                                         Select Case Color
                                             Case "1"
-                                                Color = FromZRX.LoadRes(221, "Red")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Red, "Red")
                                             Case "2"
-                                                Color = FromZRX.LoadRes(222, "Yellow")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Yellow, "Yellow")
                                             Case "3"
-                                                Color = FromZRX.LoadRes(223, "Green")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Green, "Green")
                                             Case "4"
-                                                Color = FromZRX.LoadRes(224, "Cyan")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Cyan, "Cyan")
                                             Case "5"
-                                                Color = FromZRX.LoadRes(225, "Blue")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Blue, "Blue")
                                             Case "6"
-                                                Color = FromZRX.LoadRes(226, "Magenta")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Magenta, "Magenta")
                                             Case "7"
-                                                Color = FromZRX.LoadRes(220, "White")
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_White, "White")
                                             Case Else
-                                                Color = FromZRX.LoadRes(147, "Color") + Color
+                                                Color = FromZRX.LoadRes(AppRes.IDS_SMS_Color, "Color") + Color
                                         End Select
                                     ElseIf ent.Color.ColorMethod = ColorMethod.ByBlock Then
                                         Color = "ByBlock"
@@ -1895,7 +1895,7 @@ Partial Public Class SplitterBoard
                         acSSet.Dispose()
                     End If
                 Else
-                    TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+                    TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
                     clearAllSelectedInListBox()
                 End If
                 acTrans.Commit()
@@ -2008,7 +2008,7 @@ Partial Public Class SplitterBoard
     Private Sub clearAllSelected()
         click_state = True
         Call clearAllSelectedInListBox()
-        TextBlock1.Text = FromZRX.LoadRes(154, "Object selected: 0 found")
+        TextBlock1.Text = FromZRX.LoadRes(AppRes.IDS_SMS_found_0, "Object selected: 0 found")
         Dim docobj As Document = Application.DocumentManager.MdiActiveDocument
 
         If docobj IsNot Nothing Then
@@ -2050,7 +2050,7 @@ Partial Public Class SplitterBoard
         se.EHost.Child = User_Form1
         ' m_Container.Parent must be a Windows Forms Form, or this cast throws.
         se.Owner = CType(m_Container.Parent, System.Windows.Forms.Form)
-        se.Text = FromZRX.LoadRes(163, "Select Similar Settings")
+        se.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Select_Similar_Settings, "Select Similar Settings")
         se.ShowDialog()
     End Sub
 
@@ -2084,41 +2084,41 @@ Partial Public Class SplitterBoard
         User_Form1.m_Owner = se
         se.EHost.Child = User_Form1
         se.Owner = CType(m_Container.Parent, System.Windows.Forms.Form)
-        se.Text = FromZRX.LoadRes(163, "Select Similar Settings")
+        se.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Select_Similar_Settings, "Select Similar Settings")
         se.ShowDialog()
     End Sub
 
 
     '根据相应语言 载入TextBlock字样
     Private Sub InitResource()
-        TextBlockType.Text = FromZRX.LoadRes(146, "Object Type")
-        TextBlockColor.Text = FromZRX.LoadRes(147, "Color")
-        TextBlockLayer.Text = FromZRX.LoadRes(148, "Layer")
-        TextBlockLineType.Text = FromZRX.LoadRes(149, "Line Type")
-        TextBlockLineWeight.Text = FromZRX.LoadRes(150, "Line Weight")
-        TextBlockBlockName.Text = FromZRX.LoadRes(151, "Block Name")
-        TextBlockImageName.Text = FromZRX.LoadRes(152, "Image Name")
-        TextBlockXrefName.Text = FromZRX.LoadRes(153, "Xref Name")
+        TextBlockType.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Object_Type, "Object Type")
+        TextBlockColor.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Color, "Color")
+        TextBlockLayer.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Layer, "Layer")
+        TextBlockLineType.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Line_Type, "Line Type")
+        TextBlockLineWeight.Text = FromZRX.LoadRes(AppRes.IDS_SMS_LineWeight, "Line Weight")
+        TextBlockBlockName.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Block_Name, "Block Name")
+        TextBlockImageName.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Image_Name, "Image Name")
+        TextBlockXrefName.Text = FromZRX.LoadRes(AppRes.IDS_SMS_Xref_Name, "Xref Name")
 
-        TypeColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        ColorColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        LayerColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        LTColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        LWColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        BlkColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        ImgColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
-        XRefColumn.Header = FromZRX.LoadRes(242, "Selected Item(s)") & ":"
+        TypeColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        ColorColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        LayerColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        LTColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        LWColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        BlkColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        ImgColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
+        XRefColumn.Header = FromZRX.LoadRes(AppRes.IDS_SMS_SELEDITEM, "Selected Item(s)") & ":"
 
-        select_all.ToolTip = FromZRX.LoadRes(157, "Select all filters")
-        Clear_All.ToolTip = FromZRX.LoadRes(158, "Clear all filters")
-        Refresh_Renamed.ToolTip = FromZRX.LoadRes(159, "Reload filters")
-        selectsimilar.ToolTip = FromZRX.LoadRes(160, "Selects similar object")
-        selectsimilarSE.ToolTip = FromZRX.LoadRes(163, "Select Similar settings")
-        select_all_light.ToolTip = FromZRX.LoadRes(157, "Select all filters")
-        Clear_All_light.ToolTip = FromZRX.LoadRes(158, "Clear all filters")
-        Refresh_Renamed_light.ToolTip = FromZRX.LoadRes(159, "Reload filters")
-        selectsimilar_light.ToolTip = FromZRX.LoadRes(160, "Selects similar object")
-        selectsimilarSE_light.ToolTip = FromZRX.LoadRes(163, "Select Similar settings")
+        select_all.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_all_filters, "Select all filters")
+        Clear_All.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Clear_all_filters, "Clear all filters")
+        Refresh_Renamed.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Reload_filters, "Reload filters")
+        selectsimilar.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_similar_object, "Selects similar object")
+        selectsimilarSE.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_Similar_Settings, "Select Similar settings")
+        select_all_light.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_all_filters, "Select all filters")
+        Clear_All_light.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Clear_all_filters, "Clear all filters")
+        Refresh_Renamed_light.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Reload_filters, "Reload filters")
+        selectsimilar_light.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_similar_object, "Selects similar object")
+        selectsimilarSE_light.ToolTip = FromZRX.LoadRes(AppRes.IDS_SMS_Select_Similar_Settings, "Select Similar settings")
 
     End Sub
     ''' <summary>
