@@ -25,17 +25,17 @@ Public Class PowerSelection
         Try
             ' Probe resource loading once; if it throws, m_DetectRes is set False before the
             ' titles below are loaded.
-            FromZRX.LoadRes(142, "OK")
+            FromZRX.LoadRes(AppRes.IDS_OK, "OK")
         Catch
             FromZRX.m_DetectRes = False
         End Try
         If m_Palette Is Nothing Then
             m_MainBoard = New SplitterBoard
-            m_Palette = New PaletteSet(FromZRX.LoadRes(172, "Smart Select"))
+            m_Palette = New PaletteSet(FromZRX.LoadRes(AppRes.IDS_SMS_Smart_Selection, "Smart Select"))
             m_Container = New MainBoard
             m_Container.WPFHost.Child = m_MainBoard
             m_MainBoard.m_Container = m_Container
-            m_Palette.Add(FromZRX.LoadRes(172, "Smart Select"), m_Container)
+            m_Palette.Add(FromZRX.LoadRes(AppRes.IDS_SMS_Smart_Selection, "Smart Select"), m_Container)
             m_Palette.Style = m_Palette.Style Or PaletteSetStyles.ShowPropertiesMenu
             m_Palette.DockEnabled = DockSides.Left + DockSides.Right
             ' Per-profile key built from CPROFILE; ZCADApp_Quit writes to the same path, so both

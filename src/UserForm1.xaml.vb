@@ -97,24 +97,24 @@ Partial Public Class UserForm1
     Public Sub New()
         MyBase.New()
         Me.InitializeComponent()
-        ' The numbers are resource IDs in dotNetSmartSelectRes.dll. The string is used when
+        ' The AppRes ids name resources in dotNetSmartSelectRes.dll. The string is used when
         ' resource loading is switched off.
-        Me.Select_All_Button.Content = FromZRX.LoadRes(164, "Select All")
-        Me.Clear_All_Button.Content = FromZRX.LoadRes(165, "Clear All")
+        Me.Select_All_Button.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Select_All, "Select All")
+        Me.Clear_All_Button.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Clear_All, "Clear All")
 
-        Me.Cancel_Button.Content = FromZRX.LoadRes(143, "Cancel")
-        Me.Help_Button.Content = FromZRX.LoadRes(162, "Help")
-        Me.OK_Button.Content = FromZRX.LoadRes(142, "OK")
+        Me.Cancel_Button.Content = FromZRX.LoadRes(AppRes.IDS_Cancel, "Cancel")
+        Me.Help_Button.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Help, "Help")
+        Me.OK_Button.Content = FromZRX.LoadRes(AppRes.IDS_OK, "OK")
 
-        Me.Color_Check.Content = FromZRX.LoadRes(147, "Color")
-        Me.Layer_Check.Content = FromZRX.LoadRes(148, "Layer")
-        Me.Linetype_Check.Content = FromZRX.LoadRes(166, "LInetype")
-        Me.LineType_scale_Check.Content = FromZRX.LoadRes(167, "LineType scale")
-        Me.LineWeight_Check.Content = FromZRX.LoadRes(150, "LineWeight")
-        Me.Plot_style_Check.Content = FromZRX.LoadRes(168, "Plot style")
-        Me.Object_Style_Check.Content = FromZRX.LoadRes(169, "Object Style")
-        Me.Name_Check.Content = FromZRX.LoadRes(170, "Name")
-        Me.LOOptions.Header = FromZRX.LoadRes(171, "List of Options")
+        Me.Color_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Color, "Color")
+        Me.Layer_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Layer, "Layer")
+        Me.Linetype_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_LInetype, "LInetype")
+        Me.LineType_scale_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_LineType_scale, "LineType scale")
+        Me.LineWeight_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_LineWeight, "LineWeight")
+        Me.Plot_style_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Plot_style, "Plot style")
+        Me.Object_Style_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Object_Style, "Object Style")
+        Me.Name_Check.Content = FromZRX.LoadRes(AppRes.IDS_SMS_Name, "Name")
+        Me.LOOptions.Header = FromZRX.LoadRes(AppRes.IDS_SMS_List_of_Options, "List of Options")
         ' Runs after the labels are set, so the dialog opens showing the saved setting.
         init()
     End Sub
