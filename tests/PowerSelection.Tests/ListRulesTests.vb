@@ -22,8 +22,8 @@ Public Class ListRulesTests
         Assert.Equal("AcDbBlockReference", objtype_change("AcDbBlockReference"))
         Assert.Null(objtype_change(Nothing))
 
-        Assert.Equal("Line", FromZRX.LoadRes(207, "Line"))
-        Assert.Equal("Other", FromZRX.LoadRes(207, "Other"))
+        Assert.Equal("Line", FromZRX.LoadRes(AppRes.IDS_SMS_Line, "Line"))
+        Assert.Equal("Other", FromZRX.LoadRes(AppRes.IDS_SMS_Line, "Other"))
     End Sub
 
     ''' <summary>
