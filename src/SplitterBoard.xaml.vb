@@ -1954,7 +1954,7 @@ Partial Public Class SplitterBoard
         click_state = False
     End Sub
 
-    Private Sub ListBox_MouseUp(sender As Object, e As System.Windows.Input.MouseButtonEventArgs) Handles ListBox7.MouseUp
+    Private Sub ListBox7_MouseUp(sender As Object, e As System.Windows.Input.MouseButtonEventArgs) Handles ListBox7.MouseUp
         click_state = True
         Select_Items()
         click_state = False
