@@ -42,11 +42,9 @@ Public Class FromZRX
     End Function
 
     Public Shared Function ReadColorFromUIStyleFile(ByVal strClassName As String, ByVal colorType As UInt16, ByRef colorRtn As UInt32) As Boolean
-        Dim bRtn As Boolean = GetColorFromUIStyleFile(strClassName, colorType, colorRtn)
-        Return bRtn
+        Return GetColorFromUIStyleFile(strClassName, colorType, colorRtn)
     End Function
     Public Shared Function GetRegConfigIntValue(ByVal strVarName As String, ByRef nRtnVal As Integer) As Boolean
-        Dim bRtn As Boolean = GetConfigIntValue(strVarName, nRtnVal)
-        Return bRtn
+        Return GetConfigIntValue(strVarName, nRtnVal)
     End Function
 End Class
