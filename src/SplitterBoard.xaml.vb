@@ -2134,7 +2134,7 @@ Partial Public Class SplitterBoard
             Dim red As Byte = CByte(color And &HFF)
             Dim green As Byte = CByte((color And &HFF00&) \ &H100&)
             Dim blue As Byte = CByte((color And &HFF0000&) \ &H10000&)
-            Dim paneBackgroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(CByte(255), red, green, blue))
+            Dim paneBackgroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, red, green, blue))
 
             ' ResourceDictionary.Add throws on an existing key, so the old brush is removed first.
             If Me.Resources.Contains("PaneBackgroundBrush") = True Then
@@ -2151,7 +2151,7 @@ Partial Public Class SplitterBoard
             Dim red As Byte = CByte(color And &HFF)
             Dim green As Byte = CByte((color And &HFF00&) \ &H100&)
             Dim blue As Byte = CByte((color And &HFF0000&) \ &H10000&)
-            Dim paneForegroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(CByte(255), red, green, blue))
+            Dim paneForegroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, red, green, blue))
 
             If Me.Resources.Contains("PaneForegroundBrush") = True Then
                 Me.Resources.Remove("PaneForegroundBrush")
@@ -2163,7 +2163,7 @@ Partial Public Class SplitterBoard
             Dim red As Byte = CByte(color And &HFF)
             Dim green As Byte = CByte((color And &HFF00&) \ &H100&)
             Dim blue As Byte = CByte((color And &HFF0000&) \ &H10000&)
-            Dim paneBorderBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(CByte(255), red, green, blue))
+            Dim paneBorderBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, red, green, blue))
 
             If Me.Resources.Contains("PaneBorderBrush") = True Then
                 Me.Resources.Remove("PaneBorderBrush")
@@ -2175,7 +2175,7 @@ Partial Public Class SplitterBoard
             Dim red As Byte = CByte(color And &HFF)
             Dim green As Byte = CByte((color And &HFF00&) \ &H100&)
             Dim blue As Byte = CByte((color And &HFF0000&) \ &H10000&)
-            Dim scrollBarBackgroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(CByte(255), red, green, blue))
+            Dim scrollBarBackgroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, red, green, blue))
 
             If Me.Resources.Contains("ScrollBarBackgroundBrush") = True Then
                 Me.Resources.Remove("ScrollBarBackgroundBrush")
@@ -2187,7 +2187,7 @@ Partial Public Class SplitterBoard
             Dim red As Byte = CByte(color And &HFF)
             Dim green As Byte = CByte((color And &HFF00&) \ &H100&)
             Dim blue As Byte = CByte((color And &HFF0000&) \ &H10000&)
-            Dim scrollBarForegroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(CByte(255), red, green, blue))
+            Dim scrollBarForegroundBrush As System.Windows.Media.Brush = New System.Windows.Media.SolidColorBrush(System.Windows.Media.Color.FromArgb(255, red, green, blue))
 
             If Me.Resources.Contains("ScrollBarForegroundBrush") = True Then
                 Me.Resources.Remove("ScrollBarForegroundBrush")
