@@ -416,7 +416,7 @@ Partial Public Class SplitterBoard
                 ed.SetImpliedSelection(TempSS)
             End Using
             ed.UpdateScreen()
-            Dim dbobj As Database = (Application.DocumentManager.MdiActiveDocument).Database
+            Dim dbobj As Database = Application.DocumentManager.MdiActiveDocument.Database
 
             Dim acBlkTblRec As BlockTableRecord
 
@@ -1158,7 +1158,7 @@ Partial Public Class SplitterBoard
                     ' the "mm" label, e.g. 25 as "0.25mm". The first four characters give 0.25,
                     ' and times 100 that is 25, the value code 370 expects. This holds only while
                     ' every listed value has a single digit before the point.
-                    Dim Value As Double = CDbl((Mid(CStr(templineWeightof(LineWeightCount)), 1, 4)))
+                    Dim Value As Double = CDbl(Mid(CStr(templineWeightof(LineWeightCount)), 1, 4))
                     templineWeightof(LineWeightCount) = (Value * 100).ToString
             End Select
             LineWeightCount += 1
