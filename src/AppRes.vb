@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Ids of the string resources for the interface text. Every member is a constant read through the
-''' class name, so an instance made with the empty constructor holds no state.
+''' class name.
 ''' </summary>
 Public Class AppRes
     ''' <summary>
@@ -160,9 +160,5 @@ Public Class AppRes
     Public Const IDS_SMS_TAGROTATIONACTIONENTITY As UInteger = &H400
     Public Const IDS_SMS_TAGSCALEACTIONENTITY As UInteger = &H401
     Public Const IDS_SMS_TAGSTRETCHACTIONENTITY As UInteger = &H402
-
-    Public Sub New()
-
-    End Sub
 
 End Class

@@ -7,9 +7,6 @@ Imports System.ComponentModel
 ''' </summary>
 Public Class ObjectDatas
     Implements INotifyPropertyChanged
-    Public Sub New()
-
-    End Sub
 
     ''' <summary>
     ''' The string fields stay Nothing until they are assigned, so bound views see no value before

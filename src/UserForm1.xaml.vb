@@ -95,7 +95,6 @@ Partial Public Class UserForm1
 
 
     Public Sub New()
-        MyBase.New()
         Me.InitializeComponent()
         ' The AppRes ids name resources in dotNetSmartSelectRes.dll. The string is used when
         ' resource loading is switched off.
